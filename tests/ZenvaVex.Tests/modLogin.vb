@@ -1,0 +1,47 @@
+Imports ZenvaVex
+
+' Logs in as the program does: the login window, the demo account of the Oracle stand-in.
+Friend Module modLogin
+    Friend Const gcst_strApp As String = "ZenvaVex"
+
+    ' Clears the remembered login and writes the driver name that a first start asks for.
+    Friend Sub gsub_newStart()
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\" & gcst_strApp, False)
+        IO.File.WriteAllText(gfnc_strIniFile(), "[SYSTEM]" & vbCrLf & "ORACLE=Oracle in XE" & vbCrLf)
+    End Sub
+
+    Friend Function gfnc_strIniFile() As String
+        Return IO.Path.Combine(IO.Path.GetDirectoryName(GetType(frmLogin).Assembly.Location), gcst_strApp & ".ini")
+    End Function
+
+    ' Fills the login window and clicks ログイン; returns the login window.
+    Friend Function gfnc_objLogin(ByVal strUID As String, ByVal strPWD As String, ByVal strDBN As String) As frmLogin
+        Dim objLogin As New frmLogin()
+        objLogin.Show()
+        objLogin.txtUID.Text = strUID
+        objLogin.txtPWD.Text = strPWD
+        objLogin.txtDBN.Text = strDBN
+        objLogin.cmdLogin.PerformClick()
+        Return objLogin
+    End Function
+
+    ' The SQL Pad windows that are open.
+    Friend Function gfnc_objSqlPads() As List(Of frmSqlPad)
+        Return Application.OpenForms.OfType(Of frmSqlPad).ToList()
+    End Function
+
+    ' Logs in with the demo account and returns the SQL Pad that it opens.
+    Friend Function gfnc_objSqlPad() As frmSqlPad
+        gsub_newStart()
+        gfnc_objLogin("TESTUSER", "TESTPASS", "XE_S")
+        Return gfnc_objSqlPads().Last()
+    End Function
+
+    ' Closes every window that a test left open.
+    Friend Sub gsub_closeAll()
+        For Each objForm As Form In Application.OpenForms.Cast(Of Form).ToList()
+            objForm.Dispose()
+        Next
+    End Sub
+
+End Module
