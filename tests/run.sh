@@ -6,5 +6,5 @@ set -e
 cd "$(dirname "$0")/.."
 dotnet build tests/ZenvaVex.Tests
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
-HOME=$(mktemp -d) MONO_IOMAP=all mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+PATH="$PWD/stubs:$PATH" HOME=$(mktemp -d) MONO_IOMAP=all mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
   tests/ZenvaVex.Tests/bin/Debug/net48/ZenvaVex.Tests.dll -parallel none

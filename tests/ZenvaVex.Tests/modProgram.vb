@@ -1,7 +1,8 @@
 Imports ZenvaVex
 
-' Logs in as the program does: the login window, the demo account of the Oracle stand-in.
-Friend Module modLogin
+' Drives the program as a person does: the login window with the demo account of the Oracle
+' stand-in, then SQL Pad.
+Friend Module modProgram
     Friend Const gcst_strApp As String = "ZenvaVex"
 
     ' Clears the remembered login and writes the driver name that a first start asks for.
@@ -36,6 +37,15 @@ Friend Module modLogin
         gfnc_objLogin("TESTUSER", "TESTPASS", "XE_S")
         Return gfnc_objSqlPads().Last()
     End Function
+
+    ' Types the SQL on the SQL tab and opens the Data tab.
+    Friend Sub gsub_query(ByVal objPad As frmSqlPad, ByVal strSQL As String)
+        objPad.TabControl1.SelectedIndex = 0
+        objPad.txtSQL.Focus()
+        objPad.txtSQL.Text = strSQL
+        objPad.TabControl1.Focus()
+        objPad.TabControl1.SelectedIndex = 1
+    End Sub
 
     ' Closes every window that a test left open.
     Friend Sub gsub_closeAll()

@@ -1,0 +1,51 @@
+Imports ZenvaVex
+
+Public Class ExportTests
+    Implements IDisposable
+
+    Private Const mcst_strSQL As String = "SELECT ENAME, SAL FROM TESTUSER.EMP WHERE EMPNO < 7500 ORDER BY EMPNO"
+    Private ReadOnly m_objPad As frmSqlPad = gfnc_objSqlPad()
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        gsub_closeAll()
+    End Sub
+
+    ' Clicks an Excel menu item; returns what the Excel stand-in printed when it was shown.
+    Private Function mfnc_strExcel(ByVal objItem As ToolStripMenuItem) As String
+        Dim objConsole As IO.TextWriter = Console.Out
+        Dim objOut As New IO.StringWriter()
+        Console.SetOut(objOut)
+        Try
+            objItem.PerformClick()
+        Finally
+            Console.SetOut(objConsole)
+        End Try
+        Return objOut.ToString().Replace(vbCr, "")
+    End Function
+
+    <Fact>
+    Public Sub ExcelWithApostrophePutsTheGridOnSheet1AndTheSqlOnSheet2()
+        gsub_query(m_objPad, mcst_strSQL)
+        Assert.Equal("Sheet1" & vbLf & "ENAME" & vbTab & "SAL" & vbLf &
+                     "'SMITH" & vbTab & "'800.00" & vbLf & "'ALLEN" & vbTab & "'1600.00" & vbLf &
+                     "Sheet2" & vbLf & mcst_strSQL & vbLf, mfnc_strExcel(m_objPad.cmdComma))
+    End Sub
+
+    <Fact>
+    Public Sub ExcelWithoutApostrophePutsTheValuesAsTheyAre()
+        gsub_query(m_objPad, mcst_strSQL)
+        Assert.Equal("Sheet1" & vbLf & "ENAME" & vbTab & "SAL" & vbLf &
+                     "SMITH" & vbTab & "800.00" & vbLf & "ALLEN" & vbTab & "1600.00" & vbLf &
+                     "Sheet2" & vbLf & mcst_strSQL & vbLf, mfnc_strExcel(m_objPad.cmdUnComma))
+    End Sub
+
+    <Fact>
+    Public Sub CsvWritesTheQuotedGridInShiftJis()
+        gsub_query(m_objPad, "SELECT ENAME AS 名前, SAL FROM TESTUSER.EMP WHERE EMPNO < 7500 ORDER BY EMPNO")
+        Dim strFile As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".csv")
+        gfnc_strAnswer(Sub() m_objPad.cmdCsv.PerformClick(), DialogResult.OK, strFile)
+        Assert.Equal("""名前"",""SAL""" & vbCrLf & """SMITH"",""800.00""" & vbCrLf & """ALLEN"",""1600.00""" & vbCrLf,
+                     IO.File.ReadAllText(strFile, Text.Encoding.GetEncoding("shift_jis")))
+    End Sub
+
+End Class
