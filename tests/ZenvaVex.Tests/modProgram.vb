@@ -47,6 +47,28 @@ Friend Module modProgram
         objPad.TabControl1.SelectedIndex = 1
     End Sub
 
+    ' Runs SQL on the Oracle stand-in as the demo account, with its values as parameters.
+    Friend Sub gsub_execute(ByVal strSQL As String, ByVal ParamArray objValues() As Object)
+        Using objConnection As New Data.Odbc.OdbcConnection("Driver={Oracle in XE};DBQ=XE_S;UID=TESTUSER;PWD=TESTPASS")
+            objConnection.Open()
+            Dim objCommand As New Data.Odbc.OdbcCommand(strSQL, objConnection)
+            For Each objValue As Object In objValues
+                objCommand.Parameters.AddWithValue("?", objValue)
+            Next
+            objCommand.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ' The grid's header texts and cells, a line a row, tab-separated.
+    Friend Function gfnc_strGrid(ByVal objPad As frmSqlPad) As String
+        Dim objGrid As DataGridView = objPad.DataGridView1
+        Dim objLines As New List(Of String) From {String.Join(vbTab, objGrid.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText))}
+        For Each objRow As DataGridViewRow In objGrid.Rows
+            objLines.Add(String.Join(vbTab, objRow.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value))))
+        Next
+        Return String.Join(vbLf, objLines)
+    End Function
+
     ' Closes every window that a test left open.
     Friend Sub gsub_closeAll()
         For Each objForm As Form In Application.OpenForms.Cast(Of Form).ToList()
