@@ -33,6 +33,7 @@ Public Class frmSqlPad
             ' IconName must be a manifest resource name such as "ZenvaVex.A.ico", the same form
             ' the icon menu handlers use.
             Me.Icon = New Icon(m_objAssembly.GetManifestResourceStream(IconName))
+            m_strIconName = IconName
         End If
         ' The ODBC error event only sets m_blnOnError. The error display itself is controlled by
         ' ShowError.
