@@ -1,14 +1,9 @@
 Imports ZenvaVex
 
 Public Class ExportTests
-    Implements IDisposable
+    Inherits LoggedInTest
 
     Private Const mcst_strSQL As String = "SELECT ENAME, SAL FROM TESTUSER.EMP WHERE EMPNO < 7500 ORDER BY EMPNO"
-    Private ReadOnly m_objPad As frmSqlPad = gfnc_objSqlPad()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        gsub_closeAll()
-    End Sub
 
     ' Clicks an Excel menu item; returns what the Excel stand-in printed when it was shown.
     Private Function mfnc_strExcel(ByVal objItem As ToolStripMenuItem) As String
@@ -23,20 +18,17 @@ Public Class ExportTests
         Return objOut.ToString().Replace(vbCr, "")
     End Function
 
-    <Fact>
-    Public Sub ExcelWithApostrophePutsTheGridOnSheet1AndTheSqlOnSheet2()
-        gsub_query(m_objPad, mcst_strSQL)
-        Assert.Equal("Sheet1" & vbLf & "ENAME" & vbTab & "SAL" & vbLf &
-                     "'SMITH" & vbTab & "'800.00" & vbLf & "'ALLEN" & vbTab & "'1600.00" & vbLf &
-                     "Sheet2" & vbLf & mcst_strSQL & vbLf, mfnc_strExcel(m_objPad.cmdComma))
-    End Sub
+    ' What the Excel stand-in prints for mcst_strSQL's grid, each cell prefixed with strPrefix.
+    Private Function mfnc_strSheets(ByVal strPrefix As String) As String
+        Return "Sheet1" & vbLf & "ENAME" & vbTab & "SAL" & vbLf & strPrefix & "SMITH" & vbTab & strPrefix & "800.00" & vbLf &
+               strPrefix & "ALLEN" & vbTab & strPrefix & "1600.00" & vbLf & "Sheet2" & vbLf & mcst_strSQL & vbLf
+    End Function
 
     <Fact>
-    Public Sub ExcelWithoutApostrophePutsTheValuesAsTheyAre()
+    Public Sub ExcelPutsTheGridOnSheet1WithOrWithoutApostrophesAndTheSqlOnSheet2()
         gsub_query(m_objPad, mcst_strSQL)
-        Assert.Equal("Sheet1" & vbLf & "ENAME" & vbTab & "SAL" & vbLf &
-                     "SMITH" & vbTab & "800.00" & vbLf & "ALLEN" & vbTab & "1600.00" & vbLf &
-                     "Sheet2" & vbLf & mcst_strSQL & vbLf, mfnc_strExcel(m_objPad.cmdUnComma))
+        Assert.Equal(mfnc_strSheets("'"), mfnc_strExcel(m_objPad.cmdComma))
+        Assert.Equal(mfnc_strSheets(""), mfnc_strExcel(m_objPad.cmdUnComma))
     End Sub
 
     <Fact>

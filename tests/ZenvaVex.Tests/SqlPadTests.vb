@@ -1,14 +1,13 @@
 Imports ZenvaVex
 
 Public Class SqlPadTests
-    Implements IDisposable
+    Inherits LoggedInTest
 
     Private Const mcst_strEmp As String = "SELECT ENAME, SAL FROM TESTUSER.EMP ORDER BY EMPNO"
-    Private ReadOnly m_objPad As frmSqlPad = gfnc_objSqlPad()
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overrides Sub Dispose()
         gsub_execute("DELETE FROM TESTUSER.EMP WHERE EMPNO = ?", 9999)
-        gsub_closeAll()
+        MyBase.Dispose()
     End Sub
 
     Private Sub msub_addEmp()

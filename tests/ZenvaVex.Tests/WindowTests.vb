@@ -2,14 +2,9 @@ Imports ZenvaVex
 
 ' SQL Pad's File menu, its windows and how they are told apart.
 Public Class WindowTests
-    Implements IDisposable
+    Inherits LoggedInTest
 
-    Private ReadOnly m_objPad As frmSqlPad = gfnc_objSqlPad()
     Private ReadOnly m_objShiftJis As Text.Encoding = Text.Encoding.GetEncoding("shift_jis")
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        gsub_closeAll()
-    End Sub
 
     Private Function mfnc_strTempFile() As String
         Return IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".sql")

@@ -77,3 +77,15 @@ Friend Module modProgram
     End Sub
 
 End Module
+
+' A test that starts logged in with the demo account, in SQL Pad, and closes every window at its end.
+Public MustInherit Class LoggedInTest
+    Implements IDisposable
+
+    Protected ReadOnly m_objPad As frmSqlPad = gfnc_objSqlPad()
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        gsub_closeAll()
+    End Sub
+
+End Class
