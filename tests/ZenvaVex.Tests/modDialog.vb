@@ -2,7 +2,8 @@
 Friend Module modDialog
 
     ' Runs objAction. Each modal box it opens gets strInput typed into its text box (when given) and
-    ' is closed with objResult (OK is a file dialog's Save or Open button). Returns the texts that the boxes showed, one line each.
+    ' is closed with objResult (OK is a file dialog's Save or Open button). Returns the texts that
+    ' the boxes showed, one line each.
     Friend Function gfnc_strAnswer(ByVal objAction As Action, ByVal objResult As DialogResult, Optional ByVal strInput As String = Nothing) As String
         Dim objSeen As New List(Of String)
         Dim objTimer As New Timer With {.Interval = 100}
