@@ -54,7 +54,7 @@ Public Class Sheets
 End Class
 
 Public Class Worksheet
-    Public ReadOnly Property Name As String
+    Friend ReadOnly Property Name As String
     Friend ReadOnly Values As New Dictionary(Of Tuple(Of Integer, Integer), Object)
 
     Friend Sub New(ByVal strName As String)
