@@ -16,14 +16,15 @@ Public Class clsOdbc
         Try
             Dim objAdapter As New OdbcDataAdapter
             Dim objCommand As New OdbcCommand
-            Dim objConnection As New OdbcConnection
-            objConnection.ConnectionString = _ConnectString
-            objConnection.Open()
-            objCommand.Connection = objConnection
-            objCommand.CommandText = strSQL
-            objAdapter.SelectCommand = objCommand
-            objDataTable = New DataTable
-            objAdapter.Fill(objDataTable)
+            Using objConnection As New OdbcConnection
+                objConnection.ConnectionString = _ConnectString
+                objConnection.Open()
+                objCommand.Connection = objConnection
+                objCommand.CommandText = strSQL
+                objAdapter.SelectCommand = objCommand
+                objDataTable = New DataTable
+                objAdapter.Fill(objDataTable)
+            End Using
         Catch e As Exception
             ' Errors are always swallowed. The box and event fire only on the first failure while
             ' ShowError is set, until OnError is cleared.

@@ -23,6 +23,10 @@ Public Class SqlPadTests
         m_objPad.TabControl1.SelectedIndex = 0
         Assert.Equal(0, m_objPad.DataGridView1.Columns.Count)
         Assert.False(m_objPad.cmdRefresh.Enabled)
+
+        ' Each query closes its connection: the stand-in holds no other session of the account.
+        gsub_query(m_objPad, "SELECT COUNT(*) AS N FROM information_schema.PROCESSLIST WHERE ID <> CONNECTION_ID()")
+        Assert.Equal("N" & vbLf & "0", gfnc_strGrid(m_objPad))
     End Sub
 
     <Fact>
