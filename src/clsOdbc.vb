@@ -26,6 +26,7 @@ Public Class clsOdbc
                 objAdapter.Fill(objDataTable)
             End Using
         Catch e As Exception
+            objDataTable = Nothing
             ' Errors are always swallowed. The box and event fire only on the first failure while
             ' ShowError is set, until OnError is cleared.
             If Not _OnError AndAlso _ShowError Then
@@ -35,8 +36,7 @@ Public Class clsOdbc
                 RaiseEvent On_Error()
             End If
         End Try
-        ' Nothing if connecting fails. If Fill fails, the table made above, possibly partly
-        ' filled.
+        ' Nothing if connecting or Fill fails, never a partly filled table.
         Return objDataTable
     End Function
 

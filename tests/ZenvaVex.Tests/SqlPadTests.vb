@@ -104,6 +104,11 @@ Public Class SqlPadTests
         Assert.Equal("表示しない", m_objPad.lblShowError.Text)
         m_objPad.TabControl1.SelectedIndex = 0
         Assert.Equal("", gfnc_strAnswer(Sub() gsub_query(m_objPad, "SELECT * FROM TESTUSER.NOTABLE"), DialogResult.OK))
+
+        ' A query that fails part way through its rows (the third does not fit a Decimal) shows none.
+        m_objPad.TabControl1.SelectedIndex = 0
+        gfnc_strAnswer(Sub() gsub_query(m_objPad, "SELECT CASE WHEN SEQ < 3 THEN 1 ELSE 99999999999999999999999999999999999999 END AS N FROM TESTUSER.seq_1_to_5"), DialogResult.OK)
+        Assert.Equal(0, m_objPad.DataGridView1.Rows.Count)
     End Sub
 
 End Class
