@@ -459,12 +459,13 @@ Public Class frmSqlPad
 
         Dim blnReturn As Boolean = False
         Try
-            ' Write errors are swallowed, and the function always returns False.
+            ' A write error is shown in a box. The function always returns False.
             Dim sw As New StreamWriter(strFileName, False, System.Text.Encoding.GetEncoding("shift_jis"))
             sw.Write(strData)
             sw.Close()
         Catch ex As Exception
-
+            Dim strMessage As String = "ファイルの保存に失敗しました。" & vbCrLf & ex.Message
+            MessageBox.Show(strMessage, Me.m_strFormTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
         Return blnReturn
 

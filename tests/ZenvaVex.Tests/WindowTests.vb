@@ -30,6 +30,11 @@ Public Class WindowTests
         Assert.Equal("SELECT ENAME AS 氏名 FROM TESTUSER.EMP", IO.File.ReadAllText(strNewFile, m_objShiftJis))
         Assert.Equal(strNewFile, m_objPad.lblFileName.Text)
 
+        ' A file that can't be written (a folder took its place) is told, not passed over.
+        IO.File.Delete(strNewFile)
+        IO.Directory.CreateDirectory(strNewFile)
+        Assert.Contains("ファイルの保存に失敗しました。", gfnc_strAnswer(Sub() m_objPad.cmdSaveFile.PerformClick(), DialogResult.Yes))
+
         m_objPad.cmdNewFile.PerformClick()
         Assert.Equal("", m_objPad.txtSQL.Text)
         Assert.Equal("", m_objPad.lblFileName.Text)
