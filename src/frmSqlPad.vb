@@ -379,7 +379,7 @@ Public Class frmSqlPad
             Dim strLine As String = ""
 
             For i As Integer = 0 To DataGridView1.Columns.Count - 1
-                strLine = strLine & ",""" & DataGridView1.Columns(i).HeaderText & """"
+                strLine = strLine & ",""" & DataGridView1.Columns(i).HeaderText.Replace("""", """""") & """"
             Next
             ' Substring(1) drops the leading comma. With no columns the string is empty, so
             ' Substring throws, the result becomes "", and no file is written.
@@ -388,8 +388,9 @@ Public Class frmSqlPad
             For i = 0 To DataGridView1.Rows.Count - 1
                 strLine = ""
                 For j = 0 To DataGridView1.Columns.Count - 1
-                    ' A cell whose Value is Nothing is written as an empty quoted field.
-                    strLine = strLine + ",""" & DataGridView1.Rows(i).Cells(j).Value & """"
+                    ' A cell whose Value is Nothing is written as an empty quoted field. A quote in
+                    ' a header or cell is doubled.
+                    strLine = strLine + ",""" & (DataGridView1.Rows(i).Cells(j).Value & "").Replace("""", """""") & """"
                 Next
                 strReturn = strReturn & strLine.Substring(1) & vbCrLf
             Next

@@ -33,10 +33,10 @@ Public Class ExportTests
 
     <Fact>
     Public Sub CsvWritesTheQuotedGridInShiftJis()
-        gsub_query(m_objPad, "SELECT ENAME AS 名前, SAL FROM TESTUSER.EMP WHERE EMPNO < 7500 ORDER BY EMPNO")
+        gsub_query(m_objPad, "SELECT '""' || ENAME AS ""名""""前"", SAL FROM TESTUSER.EMP WHERE EMPNO < 7500 ORDER BY EMPNO")
         Dim strFile As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".csv")
         gfnc_strAnswer(Sub() m_objPad.cmdCsv.PerformClick(), DialogResult.OK, strFile)
-        Assert.Equal("""名前"",""SAL""" & vbCrLf & """SMITH"",""800.00""" & vbCrLf & """ALLEN"",""1600.00""" & vbCrLf,
+        Assert.Equal("""名""""前"",""SAL""" & vbCrLf & """""""SMITH"",""800.00""" & vbCrLf & """""""ALLEN"",""1600.00""" & vbCrLf,
                      IO.File.ReadAllText(strFile, Text.Encoding.GetEncoding("shift_jis")))
     End Sub
 
