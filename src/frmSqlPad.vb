@@ -367,7 +367,8 @@ Public Class frmSqlPad
                 End If
             End If
         Catch ex As Exception
-
+            Dim strMessage As String = "CSVファイルの出力に失敗しました。" & vbCrLf & ex.Message
+            MessageBox.Show(strMessage, Me.m_strFormTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
         Return (blnReturn)
     End Function

@@ -38,6 +38,9 @@ Public Class ExportTests
         gfnc_strAnswer(Sub() m_objPad.cmdCsv.PerformClick(), DialogResult.OK, strFile)
         Assert.Equal("""名""""前"",""SAL""" & vbCrLf & """""""SMITH"",""800.00""" & vbCrLf & """""""ALLEN"",""1600.00""" & vbCrLf,
                      IO.File.ReadAllText(strFile, Text.Encoding.GetEncoding("shift_jis")))
+
+        ' A file that can't be written (its folder is missing) is told, not passed over.
+        Assert.Contains("CSVファイルの出力に失敗しました。", gfnc_strAnswer(Sub() m_objPad.cmdCsv.PerformClick(), DialogResult.OK, IO.Path.Combine(strFile, "x.csv")))
     End Sub
 
 End Class
