@@ -359,9 +359,9 @@ Public Class frmSqlPad
                     Dim strFilename As String = SaveFileDialog1.FileName
                     ' The CSV is written in Shift_JIS, the same encoding used for SQL files, and
                     ' overwrites any existing file.
-                    Dim sw As New StreamWriter(strFilename, False, System.Text.Encoding.GetEncoding("shift_jis"))
-                    sw.Write(strCsvData)
-                    sw.Close()
+                    Using sw As New StreamWriter(strFilename, False, System.Text.Encoding.GetEncoding("shift_jis"))
+                        sw.Write(strCsvData)
+                    End Using
                     ' After saving, the file is opened in Notepad.
                     System.Diagnostics.Process.Start("notepad.exe", strFilename)
                 End If
@@ -462,9 +462,9 @@ Public Class frmSqlPad
         Dim blnReturn As Boolean = False
         Try
             ' A write error is shown in a box. The function always returns False.
-            Dim sw As New StreamWriter(strFileName, False, System.Text.Encoding.GetEncoding("shift_jis"))
-            sw.Write(strData)
-            sw.Close()
+            Using sw As New StreamWriter(strFileName, False, System.Text.Encoding.GetEncoding("shift_jis"))
+                sw.Write(strData)
+            End Using
         Catch ex As Exception
             Dim strMessage As String = "ファイルの保存に失敗しました。" & vbCrLf & ex.Message
             MessageBox.Show(strMessage, Me.m_strFormTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
