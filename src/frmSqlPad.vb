@@ -163,8 +163,8 @@ Public Class frmSqlPad
         ' The times are compared as "yyyyMMddHHmmss" strings. This works because the fixed-width,
         ' zero-padded digits sort the same way as the times they encode. The field starts as "",
         ' which sorts before any timestamp, so the first tick after the timer starts always runs
-        ' the query.
-        If m_strNextActionTime <= Now.ToString("yyyyMMddHHmmss") Then
+        ' the query. Ticks while the SQL tab is open run nothing, so its grid stays cleared.
+        If TabControl1.SelectedTab.Name = "tabData" AndAlso m_strNextActionTime <= Now.ToString("yyyyMMddHHmmss") Then
             ' The next run is counted from the moment of this tick, not from the previous target
             ' time. A slow query therefore moves the schedule later and never triggers catch-up
             ' runs. For example, with a 30-second interval a tick at ...120000 stores ...120030.
