@@ -75,19 +75,19 @@ Public Class frmLogin
             End If
 
             If bln_Error = False AndAlso txtUID.Text.Trim.Length > 0 Then
-                mfnc_strConnectString = mfnc_strConnectString.Replace("[UID]", txtUID.Text.Trim)
+                mfnc_strConnectString = mfnc_strConnectString.Replace("[UID]", "{" & txtUID.Text.Trim.Replace("}", "}}") & "}")
             Else
                 bln_Error = True
             End If
 
             If bln_Error = False AndAlso txtPWD.Text.Trim.Length > 0 Then
-                mfnc_strConnectString = mfnc_strConnectString.Replace("[PWD]", txtPWD.Text.Trim)
+                mfnc_strConnectString = mfnc_strConnectString.Replace("[PWD]", "{" & txtPWD.Text.Trim.Replace("}", "}}") & "}")
             Else
                 bln_Error = True
             End If
 
             If bln_Error = False AndAlso txtDBN.Text.Trim.Length > 0 Then
-                mfnc_strConnectString = mfnc_strConnectString.Replace("[DBN]", txtDBN.Text.Trim)
+                mfnc_strConnectString = mfnc_strConnectString.Replace("[DBN]", "{" & txtDBN.Text.Trim.Replace("}", "}}") & "}")
             Else
                 bln_Error = True
             End If
