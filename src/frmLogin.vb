@@ -34,6 +34,7 @@ Public Class frmLogin
 
             Dim Connect As DataTable
             Dim Odbc As New clsOdbc(_ConnectString)
+            Odbc.ShowError = True
             Connect = Odbc.ffnc_objDataTable("SELECT SYSDATE FROM DUAL")
 
             If Connect IsNot Nothing AndAlso Connect.Rows.Count > 0 Then
