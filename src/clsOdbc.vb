@@ -14,9 +14,7 @@ Public Class clsOdbc
     Friend Function ffnc_objDataTable(ByVal strSQL As String) As DataTable
         Dim objDataTable As DataTable = Nothing
         Try
-            Dim objAdapter As New OdbcDataAdapter
-            Dim objCommand As New OdbcCommand
-            Using objConnection As New OdbcConnection
+            Using objAdapter As New OdbcDataAdapter, objCommand As New OdbcCommand, objConnection As New OdbcConnection
                 objConnection.ConnectionString = _ConnectString
                 objConnection.Open()
                 objCommand.Connection = objConnection
