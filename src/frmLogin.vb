@@ -17,11 +17,11 @@ Public Class frmLogin
             Me.Close()
         Else
 
-            Dim stm_strMessage As String
+            Dim strMessage As String
             '文字列の設定
-            stm_strMessage = "ログインに失敗しました。"
+            strMessage = "ログインに失敗しました。"
 
-            MessageBox.Show(stm_strMessage, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(strMessage, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
 
@@ -32,12 +32,12 @@ Public Class frmLogin
         Try
             _ConnectString = mfnc_strConnectString()
 
-            Dim Connect As DataTable
-            Dim Odbc As New clsOdbc(_ConnectString)
-            Odbc.ShowError = True
-            Connect = Odbc.ffnc_objDataTable("SELECT SYSDATE FROM DUAL")
+            Dim objDataTable As DataTable
+            Dim objOdbc As New clsOdbc(_ConnectString)
+            objOdbc.ShowError = True
+            objDataTable = objOdbc.ffnc_objDataTable("SELECT SYSDATE FROM DUAL")
 
-            If Connect IsNot Nothing AndAlso Connect.Rows.Count > 0 Then
+            If objDataTable IsNot Nothing AndAlso objDataTable.Rows.Count > 0 Then
                 m_objRegistry.gfnc_blnSetRegistry(Me.ProductName, _
                                           "UID", _
                                            txtUID.Text.Trim, _
@@ -66,31 +66,31 @@ Public Class frmLogin
         mfnc_strConnectString = ""
 
         Try
-            Dim bln_Error As Boolean = False
+            Dim blnError As Boolean = False
             mfnc_strConnectString = mcst_strConnectString
-            Dim stl_strORACLE As String = m_objIni.gfnc_strGetIni("SYSTEM", "ORACLE", "").Trim
-            If bln_Error = False AndAlso stl_strORACLE.Length > 0 Then
-                mfnc_strConnectString = mfnc_strConnectString.Replace("[ORACLE]", stl_strORACLE)
+            Dim strDriverName As String = m_objIni.gfnc_strGetIni("SYSTEM", "ORACLE", "").Trim
+            If blnError = False AndAlso strDriverName.Length > 0 Then
+                mfnc_strConnectString = mfnc_strConnectString.Replace("[ORACLE]", strDriverName)
             Else
-                bln_Error = True
+                blnError = True
             End If
 
-            If bln_Error = False AndAlso txtUID.Text.Trim.Length > 0 Then
+            If blnError = False AndAlso txtUID.Text.Trim.Length > 0 Then
                 mfnc_strConnectString = mfnc_strConnectString.Replace("[UID]", "{" & txtUID.Text.Trim.Replace("}", "}}") & "}")
             Else
-                bln_Error = True
+                blnError = True
             End If
 
-            If bln_Error = False AndAlso txtPWD.Text.Trim.Length > 0 Then
+            If blnError = False AndAlso txtPWD.Text.Trim.Length > 0 Then
                 mfnc_strConnectString = mfnc_strConnectString.Replace("[PWD]", "{" & txtPWD.Text.Trim.Replace("}", "}}") & "}")
             Else
-                bln_Error = True
+                blnError = True
             End If
 
-            If bln_Error = False AndAlso txtDBN.Text.Trim.Length > 0 Then
+            If blnError = False AndAlso txtDBN.Text.Trim.Length > 0 Then
                 mfnc_strConnectString = mfnc_strConnectString.Replace("[DBN]", "{" & txtDBN.Text.Trim.Replace("}", "}}") & "}")
             Else
-                bln_Error = True
+                blnError = True
             End If
 
         Catch ex As Exception
@@ -106,9 +106,9 @@ Public Class frmLogin
     Private Sub frmLogin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If m_objIni.gfnc_strGetIni("SYSTEM", "ORACLE", "").Trim.Length = 0 Then
-            Dim object_name As String = InputBox("OracleのODBCドライバ名を入力してください", "ODBC ドライバ", "Oracle in XE")
-            If object_name.Trim.Length > 0 Then
-                m_objIni.gsub_putIni("SYSTEM", "ORACLE", object_name)
+            Dim strDriverName As String = InputBox("OracleのODBCドライバ名を入力してください", "ODBC ドライバ", "Oracle in XE")
+            If strDriverName.Trim.Length > 0 Then
+                m_objIni.gsub_putIni("SYSTEM", "ORACLE", strDriverName)
             Else
                 Me.Close()
                 Exit Sub
