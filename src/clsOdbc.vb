@@ -30,7 +30,7 @@ Public Class clsOdbc
             If Not _OnError AndAlso _ShowError Then
                 ' Set first, so On_Error handlers already see it true.
                 _OnError = True
-                MessageBox.Show(e.Message.ToString(), "ODBC", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(e.Message, "ODBC", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 RaiseEvent On_Error()
             End If
         End Try
