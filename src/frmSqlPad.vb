@@ -1,7 +1,6 @@
 Imports System.IO
 Imports System.Text
 Imports System.Reflection
-Imports ZenvaVex.clsOdbc
 
 
 Public Class frmSqlPad
@@ -134,8 +133,8 @@ Public Class frmSqlPad
             strMessage = strMessage & "再表示間隔（秒数）を指定してください"
             ' The label reads "N 秒". Splitting on the space gives the current number, which is
             ' offered as the default input.
-            Dim t As String() = lblIntervalSecond.Text.Split(CChar(" "))
-            strLine = InputBox(strMessage, Me.m_strFormTitle, t(0).ToString)
+            Dim strInterval As String() = lblIntervalSecond.Text.Split(" "c)
+            strLine = InputBox(strMessage, Me.m_strFormTitle, strInterval(0))
             ' An empty entry, including a cancelled InputBox, leaves the interval unchanged and
             ' returns False. cmdInterval_Click then does not start the timer.
             If strLine.Trim.Length > 0 Then
@@ -227,15 +226,15 @@ Public Class frmSqlPad
     Private Sub cmdMakeClone_Click(sender As Object, e As EventArgs) Handles cmdMakeClone.Click
         ' The clone gets its own clsOdbc on the same connection string. It also gets the current
         ' icon, and an empty name keeps the designer icon.
-        Dim o As New ZenvaVex.frmSqlPad(_ConnectString, m_strIconName)
-        o.ShowConnectString = _ShowConnectString
-        o.Show()
+        Dim objSqlPad As New ZenvaVex.frmSqlPad(_ConnectString, m_strIconName)
+        objSqlPad.ShowConnectString = _ShowConnectString
+        objSqlPad.Show()
     End Sub
     Private Sub cmdLogin_Click(sender As Object, e As EventArgs) Handles cmdLogin.Click
         If mfnc_blnEditCheck() Then
             ' The login form is shown before this window closes.
-            Dim o As frmLogin = New ZenvaVex.frmLogin()
-            o.Show()
+            Dim objLogin As frmLogin = New ZenvaVex.frmLogin()
+            objLogin.Show()
             Me.Close()
         End If
     End Sub
